@@ -61,9 +61,9 @@ Public Class DialogTests
                   Assert.False(main.lblStatus2.Visible)
                   main.Close()
               End Sub)
-        Dim zip As String = Path.GetFileName(SomeConst.strUrlVersioneOnline)
-        Assert.Equal("FyadThisURL-9.9.9.9.zip", zip)
-        Assert.Equal(File.ReadAllBytes(Path.Combine(UpdatesFolder, zip)), File.ReadAllBytes(Path.Combine(folder, zip)))
+        Dim served As String = Path.Combine(UpdatesFolder, Path.GetFileName(SomeConst.strUrlVersioneOnline))
+        Dim saved As String = Path.Combine(folder, "FyadThisURL-" & SomeConst.strVersioneOnline & ".zip")
+        Assert.Equal(File.ReadAllBytes(served), File.ReadAllBytes(saved))
     End Sub
 
     <Fact> Public Sub Download_ReportsAnErrorAndSavesNothingWhenCancelled()

@@ -64,7 +64,7 @@ Public Class MainFormTests
     End Sub
 
     <Fact> Public Sub IncludeDomain_IsStoredSavedOnExitAndReReadOnActivation()
-        Settings.Save()
+        Settings.Save() ' CopyDomain on, as stored before the program starts
         Start(Sub(main)
                   main.Check1.Checked = False
                   Assert.False(Settings.CopyDomain)
