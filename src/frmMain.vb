@@ -73,15 +73,22 @@ Partial Friend Class frmMain
             strUrlEncoded = Uri.EscapeUriString(strLongUrl)
             strFinalApi = "http://is.gd/api.php?longurl=" & Uri.EscapeDataString(strLongUrl)
 
-            If strUrlEncoded.Substring(0, 7) = "http://" Then
+            If Strings.Left(strUrlEncoded, 7) = "http://" Then
                 strDoaminOnly = strUrlEncoded.Replace("http://", "")
-            ElseIf strUrlEncoded.Substring(0, 8) = "https://" Then
+            ElseIf Strings.Left(strUrlEncoded, 8) = "https://" Then
                 strDoaminOnly = strUrlEncoded.Replace("https://", "")
             End If
 
-            Dim client As New WebClient
-            strResponse = client.DownloadString(strFinalApi)
-            client.Dispose()
+            Try
+                Using client As New WebClient
+                    strResponse = client.DownloadString(strFinalApi)
+                End Using
+            Catch ex As WebException
+                MsgBox("Something went wrong (" & ex.Message & ").", MsgBoxStyle.Critical, "Error")
+                PasteBTN.Enabled = True
+                SnipBTN.Enabled = True
+                Exit Sub
+            End Try
 
             'Check the domain name
             arrSplt = Split(strDoaminOnly, "/")
@@ -151,15 +158,22 @@ Partial Friend Class frmMain
             strUrlEncoded = Uri.EscapeUriString(strLongUrl)
             strFinalApi = "http://is.gd/api.php?longurl=" & Uri.EscapeDataString(strLongUrl)
 
-            If strUrlEncoded.Substring(0, 7) = "http://" Then
+            If Strings.Left(strUrlEncoded, 7) = "http://" Then
                 strDoaminOnly = strUrlEncoded.Replace("http://", "")
-            ElseIf strUrlEncoded.Substring(0, 8) = "https://" Then
+            ElseIf Strings.Left(strUrlEncoded, 8) = "https://" Then
                 strDoaminOnly = strUrlEncoded.Replace("https://", "")
             End If
 
-            Dim client As New WebClient
-            strResponse = client.DownloadString(strFinalApi)
-            client.Dispose()
+            Try
+                Using client As New WebClient
+                    strResponse = client.DownloadString(strFinalApi)
+                End Using
+            Catch ex As WebException
+                MsgBox("Something went wrong (" & ex.Message & ").", MsgBoxStyle.Critical, "Error")
+                PasteBTN.Enabled = True
+                SnipBTN.Enabled = True
+                Exit Sub
+            End Try
 
             'Check the domain name
             arrSplt = Split(strDoaminOnly, "/")
@@ -188,8 +202,9 @@ Partial Friend Class frmMain
     End Sub
 
     Private Sub BWupd_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWupd.DoWork
-        Dim wbCli As WebClient = New WebClient()
-        strCurrentVersTxtOnline = wbCli.DownloadString("http://updates.example/bin/FyadThisURL/currentvers.txt")
+        Using wbCli As WebClient = New WebClient()
+            strCurrentVersTxtOnline = wbCli.DownloadString("http://updates.example/bin/FyadThisURL/currentvers.txt")
+        End Using
 
     End Sub
 

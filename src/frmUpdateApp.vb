@@ -37,11 +37,11 @@ Public Class frmUpdateApp
         ' If the save dialog is cancelled, nothing is downloaded and the form stays open.
         If dlgRes = Windows.Forms.DialogResult.OK Then
             Try
-                Dim objWebClient As New WebClient()
-                ' DownloadFile blocks the UI thread until it finishes and replaces any file
-                ' already at the chosen path.
-                objWebClient.DownloadFile(SomeConst.strUrlVersioneOnline, SaveFileDialog.FileName)
-                objWebClient.Dispose()
+                Using objWebClient As New WebClient()
+                    ' DownloadFile blocks the UI thread until it finishes and replaces any file
+                    ' already at the chosen path.
+                    objWebClient.DownloadFile(SomeConst.strUrlVersioneOnline, SaveFileDialog.FileName)
+                End Using
                 MessageBox.Show("Done. Your update is here: " & Environment.NewLine & SaveFileDialog.FileName & Environment.NewLine & Environment.NewLine & "You'll need to extract the files from the archive and replace the old ones.", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 ' The status notice is hidden only after a successful download, so it remains
                 ' visible after an error.

@@ -44,6 +44,28 @@ Public Class MainFormTests
         main.SnipBTN.PerformClick()
         Assert.StartsWith("http://is.gd/", main.ShortURLBox.Text)
         Assert.Equal(main.ShortURLBox.Text, Clipboard.GetText())
+
+        ' A partly typed address goes to the service as it stands.
+        main.LongURLBox.Text = "http:/"
+        main.SnipBTN.PerformClick()
+        Assert.StartsWith("http://is.gd/", main.ShortURLBox.Text)
+
+        ' Without the service an error is shown, and the buttons work again.
+        Dim caption As String = Nothing
+        Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:9")
+        Try
+            UI.Answer(Sub(box)
+                          caption = box.Text
+                          box.Close()
+                      End Sub)
+            main.SnipBTN.PerformClick()
+        Finally
+            WebRequest.DefaultWebProxy = proxy
+        End Try
+        Assert.Equal("Error", caption)
+        Assert.Equal("", main.ShortURLBox.Text)
+        Assert.True(main.SnipBTN.Enabled AndAlso main.PasteBTN.Enabled)
     End Sub
 
     <Fact> Public Sub MakeItShort_WarnsAndCallsNothingForAMissingOrUnfitUrl()

@@ -4,6 +4,8 @@ Imports System.Reflection
 Imports System.Threading
 
 Module UI
+    ''' <summary>Answers still waiting for a window; a test that fails before its window opens leaves them to its end.</summary>
+    Friend ReadOnly Waiting As New List(Of System.Windows.Forms.Timer)
     Friend ReadOnly UpdatesFolder As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/updates/bin/FyadThisURL"))
 
     Friend ReadOnly Property Forms As Global.FyadThisURL.My.MyProject.MyForms
@@ -28,6 +30,7 @@ Module UI
     Friend Sub Answer(ByVal ParamArray answers() As Action(Of Form))
         Dim seen As New List(Of Form)(Application.OpenForms.Cast(Of Form))
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+        Waiting.Add(timer)
         AddHandler timer.Tick, Sub()
                                    Dim opened As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso Not seen.Contains(f))
                                    If opened Is Nothing Then Return
@@ -91,6 +94,8 @@ Public MustInherit Class FormTest
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Waiting.ForEach(Sub(t) t.Dispose())
+        Waiting.Clear()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Close()
         Next
