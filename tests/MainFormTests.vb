@@ -52,17 +52,13 @@ Public Class MainFormTests
 
         ' Without the service an error is shown, and the buttons work again.
         Dim caption As String = Nothing
-        Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
-        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:9")
-        Try
-            UI.Answer(Sub(box)
-                          caption = box.Text
-                          box.Close()
-                      End Sub)
-            main.SnipBTN.PerformClick()
-        Finally
-            WebRequest.DefaultWebProxy = proxy
-        End Try
+        Unreachable(Sub()
+                        UI.Answer(Sub(box)
+                                      caption = box.Text
+                                      box.Close()
+                                  End Sub)
+                        main.SnipBTN.PerformClick()
+                    End Sub)
         Assert.Equal("Error", caption)
         Assert.Equal("", main.ShortURLBox.Text)
         Assert.True(main.SnipBTN.Enabled AndAlso main.PasteBTN.Enabled)
@@ -112,17 +108,13 @@ Public Class MainFormTests
     <Fact> Public Sub UpdateCheck_KeepsTheLinkHiddenWhenTheServerCannotBeReached()
         Settings.CheckForUpdates = True
         SomeConst.strVersioneOnline = Nothing
-        Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
-        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:9")
-        Try
-            Start(Sub(main)
-                      Assert.True(WaitFor(Function() Not main.BWupd.IsBusy))
-                      Assert.False(main.lblStatus2.Visible)
-                      main.Close()
-                  End Sub)
-        Finally
-            WebRequest.DefaultWebProxy = proxy
-        End Try
+        Unreachable(Sub()
+                        Start(Sub(main)
+                                  Assert.True(WaitFor(Function() Not main.BWupd.IsBusy))
+                                  Assert.False(main.lblStatus2.Visible)
+                                  main.Close()
+                              End Sub)
+                    End Sub)
         Assert.Null(SomeConst.strVersioneOnline)
     End Sub
 

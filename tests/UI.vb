@@ -63,6 +63,17 @@ Module UI
         Return condition()
     End Function
 
+    ''' <summary>Runs the action with every web request sent through a proxy where nothing answers.</summary>
+    Friend Sub Unreachable(ByVal action As Action)
+        Dim proxy As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:9")
+        Try
+            action()
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+        End Try
+    End Sub
+
     Friend Const WM_ACTIVATE As Integer = &H6
 
     ''' <summary>Delivers a window message to the control as the message loop would.</summary>
