@@ -26,7 +26,7 @@ Partial Friend Class frmMain
     End Sub
 
     Private Sub frmMain_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        If My.Settings.CloseWithEsc And eventArgs.KeyChar = Chr(27) Then
+        If My.Settings.CloseWithEsc And eventArgs.KeyChar = Chr(Keys.Escape) Then
             Me.Close()
         End If
     End Sub
