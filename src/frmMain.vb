@@ -55,7 +55,7 @@ Partial Friend Class frmMain
         Dim strLongUrl As String = LongURLBox.Text
         Dim strUrlEncoded As String
         Dim strFinalApi As String
-        Dim strDoaminOnly As String = ""
+        Dim strDomainOnly As String = ""
         Dim strResponse As String
         Dim arrSplt() As String
 
@@ -74,9 +74,9 @@ Partial Friend Class frmMain
             strFinalApi = "http://is.gd/api.php?longurl=" & Uri.EscapeDataString(strLongUrl)
 
             If Strings.Left(strUrlEncoded, 7) = "http://" Then
-                strDoaminOnly = strUrlEncoded.Replace("http://", "")
+                strDomainOnly = strUrlEncoded.Replace("http://", "")
             ElseIf Strings.Left(strUrlEncoded, 8) = "https://" Then
-                strDoaminOnly = strUrlEncoded.Replace("https://", "")
+                strDomainOnly = strUrlEncoded.Replace("https://", "")
             End If
 
             Try
@@ -91,7 +91,7 @@ Partial Friend Class frmMain
             End Try
 
             'Check the domain name
-            arrSplt = Split(strDoaminOnly, "/")
+            arrSplt = Split(strDomainOnly, "/")
             strFinalUrlNoh = Replace(arrSplt(0), ".", "_")
 
             strFinalUrl = strResponse & "  [" & strFinalUrlNoh & "]"
@@ -140,7 +140,7 @@ Partial Friend Class frmMain
         Dim strLongUrl As String = LongURLBox.Text
         Dim strUrlEncoded As String
         Dim strFinalApi As String
-        Dim strDoaminOnly As String = ""
+        Dim strDomainOnly As String = ""
         Dim strResponse As String
         Dim arrSplt() As String
 
@@ -159,9 +159,9 @@ Partial Friend Class frmMain
             strFinalApi = "http://is.gd/api.php?longurl=" & Uri.EscapeDataString(strLongUrl)
 
             If Strings.Left(strUrlEncoded, 7) = "http://" Then
-                strDoaminOnly = strUrlEncoded.Replace("http://", "")
+                strDomainOnly = strUrlEncoded.Replace("http://", "")
             ElseIf Strings.Left(strUrlEncoded, 8) = "https://" Then
-                strDoaminOnly = strUrlEncoded.Replace("https://", "")
+                strDomainOnly = strUrlEncoded.Replace("https://", "")
             End If
 
             Try
@@ -176,7 +176,7 @@ Partial Friend Class frmMain
             End Try
 
             'Check the domain name
-            arrSplt = Split(strDoaminOnly, "/")
+            arrSplt = Split(strDomainOnly, "/")
             strFinalUrlNoh = Replace(arrSplt(0), ".", "_")
 
             strFinalUrl = strResponse & "  [" & strFinalUrlNoh & "]"
